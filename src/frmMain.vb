@@ -1,0 +1,34 @@
+Imports System.DirectoryServices
+Public Class frmMain
+
+    Private Sub btnAudit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAudit.Click
+        ''''############################
+        ''''Purpose:   Lists every computer beneath the LDAP path in the text box
+        ''''           with its Bitlocker Recovery Key
+
+        Dim lstComputers As New List(Of Record_Computers_Bitlocker)
+        Try
+
+            Dim objSearcher As New DirectorySearcher
+
+            objSearcher.SearchRoot = New DirectoryEntry(txtLDAPPath.Text)
+            objSearcher.Filter = "(objectClass=computer)"
+            objSearcher.SearchScope = SearchScope.Subtree
+
+            For Each objResult As SearchResult In objSearcher.FindAll
+                Dim strDescription As String = ""
+                If objResult.Properties.Contains("description") Then
+                    strDescription = objResult.Properties.Item("description")(0)
+                End If
+                Dim BitlockerInfo As BitlockerInfo = ReturnRecoveryKey(objResult.Path)
+                lstComputers.Add(New Record_Computers_Bitlocker(objResult.Properties.Item("name")(0), strDescription, BitlockerInfo.RecoveryPassword, BitlockerInfo.WhenCreated, BitlockerInfo.WhenChanged, BitlockerInfo.DistinguishedName))
+            Next
+
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+        dgvComputers.DataSource = lstComputers
+
+    End Sub
+
+End Class
