@@ -9,13 +9,14 @@ Public Class frmMain
         Dim lstComputers As New List(Of Record_Computers_Bitlocker)
         Try
 
-            Dim objSearcher As New DirectorySearcher
+            Using objSearchRoot As New DirectoryEntry(txtLDAPPath.Text), objSearcher As New DirectorySearcher
 
-            objSearcher.SearchRoot = New DirectoryEntry(txtLDAPPath.Text)
+            objSearcher.SearchRoot = objSearchRoot
             objSearcher.Filter = "(objectClass=computer)"
             objSearcher.SearchScope = SearchScope.Subtree
 
-            For Each objResult As SearchResult In objSearcher.FindAll
+            Using objSearchResults As SearchResultCollection = objSearcher.FindAll
+            For Each objResult As SearchResult In objSearchResults
                 Dim strDescription As String = ""
                 If objResult.Properties.Contains("description") Then
                     strDescription = objResult.Properties.Item("description")(0)
@@ -23,6 +24,8 @@ Public Class frmMain
                 Dim BitlockerInfo As BitlockerInfo = ReturnRecoveryKey(objResult.Path)
                 lstComputers.Add(New Record_Computers_Bitlocker(objResult.Properties.Item("name")(0), strDescription, BitlockerInfo.RecoveryPassword, BitlockerInfo.WhenCreated, BitlockerInfo.WhenChanged, BitlockerInfo.DistinguishedName))
             Next
+            End Using
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -18,9 +18,9 @@ Module modGobal
         strDescription = ""
         Try
 
-            Dim objSearcher As New DirectorySearcher
+            Using objSearchRoot As New DirectoryEntry(strComputerObjectLDAP), objSearcher As New DirectorySearcher
 
-            objSearcher.SearchRoot = New DirectoryEntry(strComputerObjectLDAP)
+            objSearcher.SearchRoot = objSearchRoot
             ' The string converts to 1000. A nonzero page size makes the server return results in
             ' pages, so results past its per-query limit are still read.
             objSearcher.PageSize = "1000"
@@ -29,7 +29,7 @@ Module modGobal
             ' whole subtree.
             objSearcher.SearchScope = SearchScope.Subtree
 
-            Dim objSearchResults As SearchResultCollection = objSearcher.FindAll
+            Using objSearchResults As SearchResultCollection = objSearcher.FindAll
 
 
             Dim BitlockerInfo As New BitlockerInfo
@@ -53,6 +53,8 @@ Module modGobal
             Next
 
             Return BitlockerInfo
+            End Using
+            End Using
 
         Catch e As Exception
             MsgBox(e.Message)
