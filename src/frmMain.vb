@@ -12,6 +12,8 @@ Public Class frmMain
             Using objSearchRoot As New DirectoryEntry(txtLDAPPath.Text), objSearcher As New DirectorySearcher
 
             objSearcher.SearchRoot = objSearchRoot
+            ' As in ReturnRecoveryKey: paged, so computers past the server's per-query limit are listed too.
+            objSearcher.PageSize = 1000
             objSearcher.Filter = "(objectClass=computer)"
             objSearcher.SearchScope = SearchScope.Subtree
 
