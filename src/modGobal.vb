@@ -21,9 +21,9 @@ Module modGobal
             Using objSearchRoot As New DirectoryEntry(strComputerObjectLDAP), objSearcher As New DirectorySearcher
 
             objSearcher.SearchRoot = objSearchRoot
-            ' The string converts to 1000. A nonzero page size makes the server return results in
+            ' A nonzero page size makes the server return results in
             ' pages, so results past its per-query limit are still read.
-            objSearcher.PageSize = "1000"
+            objSearcher.PageSize = 1000
             objSearcher.Filter = "(&(objectClass=msFVE-RecoveryInformation))"
             ' Recovery records are stored beneath the computer object, so the search covers its
             ' whole subtree.
