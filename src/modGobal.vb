@@ -10,12 +10,6 @@ Module modGobal
         ''''           and returns the Recovery Key attribute
         ''''Parameters: strComputerObjectLDAP: the LDAP path to the computer to get the Bitlocker Recovery Key from
 
-        Dim i As Integer = 0
-        Dim strAddress, strDescription, strDN As String
-        Dim strLDAPPath As String = ""
-        strDN = ""
-        strAddress = ""
-        strDescription = ""
         Try
 
             Using objSearchRoot As New DirectoryEntry(strComputerObjectLDAP), objSearcher As New DirectorySearcher
