@@ -11,22 +11,22 @@ Public Class frmMain
 
             Using objSearchRoot As New DirectoryEntry(txtLDAPPath.Text), objSearcher As New DirectorySearcher
 
-            objSearcher.SearchRoot = objSearchRoot
-            ' As in ReturnRecoveryKey: paged, so computers past the server's per-query limit are listed too.
-            objSearcher.PageSize = 1000
-            objSearcher.Filter = "(objectClass=computer)"
-            objSearcher.SearchScope = SearchScope.Subtree
+                objSearcher.SearchRoot = objSearchRoot
+                ' As in ReturnRecoveryKey: paged, so computers past the server's per-query limit are listed too.
+                objSearcher.PageSize = 1000
+                objSearcher.Filter = "(objectClass=computer)"
+                objSearcher.SearchScope = SearchScope.Subtree
 
-            Using objSearchResults As SearchResultCollection = objSearcher.FindAll
-            For Each objResult As SearchResult In objSearchResults
-                Dim strDescription As String = ""
-                If objResult.Properties.Contains("description") Then
-                    strDescription = objResult.Properties.Item("description")(0)
-                End If
-                Dim BitlockerInfo As BitlockerInfo = ReturnRecoveryKey(objResult.Path)
-                lstComputers.Add(New Record_Computers_Bitlocker(objResult.Properties.Item("name")(0), strDescription, BitlockerInfo.RecoveryPassword, BitlockerInfo.WhenCreated, BitlockerInfo.WhenChanged, BitlockerInfo.DistinguishedName))
-            Next
-            End Using
+                Using objSearchResults As SearchResultCollection = objSearcher.FindAll
+                    For Each objResult As SearchResult In objSearchResults
+                        Dim strDescription As String = ""
+                        If objResult.Properties.Contains("description") Then
+                            strDescription = objResult.Properties.Item("description")(0)
+                        End If
+                        Dim BitlockerInfo As BitlockerInfo = ReturnRecoveryKey(objResult.Path)
+                        lstComputers.Add(New Record_Computers_Bitlocker(objResult.Properties.Item("name")(0), strDescription, BitlockerInfo.RecoveryPassword, BitlockerInfo.WhenCreated, BitlockerInfo.WhenChanged, BitlockerInfo.DistinguishedName))
+                    Next
+                End Using
             End Using
 
         Catch ex As Exception
